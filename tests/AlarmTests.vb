@@ -3,25 +3,29 @@ Imports System.Threading
 Public Class AlarmTests
     Private Declare Function FlashWindow Lib "user32" (ByVal hwnd As IntPtr, ByVal bInvert As Integer) As Integer
 
-    ' Sets the alarm of a shown clock to the coming minute through its menu, and gives the start
-    ' of that minute; a minute that starts in under two seconds is passed over.
-    Private Function SetAlarmToTheComingMinute(clock As frmMyBigClock) As Date
-        clock.Show()
-        Dim due = Now.Date.AddMinutes(Math.Floor(Now.TimeOfDay.TotalMinutes) + 1)
-        If (due - Now).TotalSeconds < 2 Then due = due.AddMinutes(1)
-        ClickAndAnswer(clock.AlarmTimeToolStripMenuItem, Format(due, "H:mm"))
-        Return due
+    ' The start of the coming minute; a minute that starts in under two seconds is passed over.
+    Private Function ComingMinute() As Date
+        Dim soon = Now.AddSeconds(2)
+        Return soon.Date.AddMinutes(Math.Floor(soon.TimeOfDay.TotalMinutes) + 1)
     End Function
 
+    ' Shows the clock and sets its alarm to the given minute through its menu.
+    Private Sub SetAlarm(clock As frmMyBigClock, due As Date)
+        clock.Show()
+        ClickAndAnswer(clock.AlarmTimeToolStripMenuItem, Format(due, "H:mm"))
+    End Sub
+
     Private Sub WaitUntil(time As Date)
-        If time > Now Then Thread.Sleep(time - Now)
+        Dim wait = time - Now
+        If wait > TimeSpan.Zero Then Thread.Sleep(wait)
     End Sub
 
     <Fact>
     Public Sub AlarmRingsAtSecondZeroOfItsMinute()
         Using ringing As New frmMyBigClock(), silent As New frmMyBigClock()
-            Dim due = SetAlarmToTheComingMinute(ringing)
-            SetAlarmToTheComingMinute(silent)
+            Dim due = ComingMinute()
+            SetAlarm(ringing, due)
+            SetAlarm(silent, due)
             silent.AlarmStatusToolStripMenuItem.PerformClick()
             Tick(ringing)
             Tick(ringing)
@@ -45,7 +49,8 @@ Public Class AlarmTests
     <Fact>
     Public Sub StopAlarmEndsTheRinging()
         Using clock As New frmMyBigClock()
-            Dim due = SetAlarmToTheComingMinute(clock)
+            Dim due = ComingMinute()
+            SetAlarm(clock, due)
             WaitUntil(due.AddMilliseconds(100))
             Tick(clock)
             Tick(clock)
