@@ -54,7 +54,10 @@ Public Class frmMyBigClock
             newFontSize = w
         End If
 
+        Dim oldFont As Font = lbl_ClockTime.Font
         lbl_ClockTime.Font = New Font(lbl_ClockTime.Font.FontFamily, newFontSize, lbl_ClockTime.Font.Style)
+        ' The first old font is the form's own, shared with its other controls.
+        If oldFont IsNot Me.Font Then oldFont.Dispose()
     End Sub
 
   
@@ -83,14 +86,12 @@ Public Class frmMyBigClock
     Private Sub AlarmTimeToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AlarmTimeToolStripMenuItem.Click
         On Error GoTo zzzAlarmSetError
 
-        ' A cancelled or unreadable entry makes CDate fail. The handler then resets the time but
-        ' leaves ON/OFF unchanged.
+        ' A cancelled or unreadable entry makes CDate fail. The handler then leaves the alarm as it was.
         AlarmTimeToolStripMenuItem.Text = Format(CDate(InputBox("Enter the alarm time (hh:mm)", "My Big Clock", "00:00")), "h:mm tt")
         AlarmStatusToolStripMenuItem.Text = "Alarm is ON"
         Exit Sub
 
 zzzAlarmSetError:
-        AlarmTimeToolStripMenuItem.Text = "00:00 AM"
         Exit Sub
     End Sub
 End Class

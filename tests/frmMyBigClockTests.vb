@@ -48,11 +48,11 @@ Public Class frmMyBigClockTests
     End Sub
 
     <Fact>
-    Public Sub CancelledAlarmTimeResetsTheTimeAndKeepsTheStatus()
+    Public Sub CancelledAlarmTimeKeepsTheAlarm()
         Using clock As New frmMyBigClock()
             ClickAndAnswer(clock.AlarmTimeToolStripMenuItem, "7:05")
             ClickAndAnswer(clock.AlarmTimeToolStripMenuItem, Nothing)
-            Assert.Equal("00:00 AM", clock.AlarmTimeToolStripMenuItem.Text)
+            Assert.Equal("7:05 AM", clock.AlarmTimeToolStripMenuItem.Text)
             Assert.Equal("Alarm is ON", clock.AlarmStatusToolStripMenuItem.Text)
         End Using
     End Sub
